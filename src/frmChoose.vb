@@ -86,6 +86,8 @@ Friend Class frmChoose
         End If
         MP3FileName = MP3FileName & fileMP3.FileName
         frmTag.DefInstance.ShowDialog()
+        ' A closed dialog is only hidden; disposing it makes the next file open in a fresh form.
+        frmTag.DefInstance.Dispose()
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
@@ -97,6 +99,7 @@ Friend Class frmChoose
         End If
         MP3FileName = MP3FileName & fileMP3.FileName
         frmTag.DefInstance.ShowDialog()
+        frmTag.DefInstance.Dispose()
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
