@@ -89,8 +89,8 @@ Public Class library
     'Function to load previous list of songs into listbox when program is loaded.
 #Region "Read XML Function"
     Private Sub Read_XML()
+        Dim xmlReader As New XmlTextReader("C:\Program Files\JalviTix\Playlist\JalviTixList.xml")
         Try
-            Dim xmlReader As New XmlTextReader("C:\Program Files\JalviTix\Playlist\JalviTixList.xml")
             ' With no resolver, the reader does not fetch external DTDs or entities referenced by
             ' the file.
             xmlReader.XmlResolver = Nothing
@@ -124,7 +124,9 @@ Public Class library
         Catch ex As Exception
 
             ' Any read failure, including a missing or malformed file, replaces the file with an
-            ' empty list. Entries added before the failure stay in the listbox.
+            ' empty list. Entries added before the failure stay in the listbox. The reader is closed
+            ' first, as it still holds a malformed file open.
+            xmlReader.Close()
             Evvetor_Build()
         End Try
     End Sub
