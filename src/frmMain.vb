@@ -94,7 +94,7 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
                 t.Start()
                 ' Pumping messages lets a second click reach the Flag = 1 branch while this call
                 ' is still waiting. Flag becomes 2 whether the thread finished or was aborted.
-                Do Until t.ThreadState = Threading.ThreadState.Stopped
+                Do While t.IsAlive
                     Application.DoEvents()
                     Application.DoEvents()
                 Loop

@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' Closes each message box as soon as it shows, on whichever thread shows it, and keeps its text,
-''' so that a test can run code that ends in MsgBox or MessageBox.Show.
+''' Answers each message box with its first button (OK) as soon as it shows, on whichever thread
+''' shows it, and keeps its text, so that a test can run code that ends in MsgBox or MessageBox.Show.
 ''' </summary>
 Public NotInheritable Class MessageBoxes
     Implements IDisposable
@@ -38,7 +38,8 @@ Public NotInheritable Class MessageBoxes
                     SyncLock m_Texts
                         m_Texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
                     End SyncLock
-                    box.BeginInvoke(New MethodInvoker(AddressOf box.Close))
+                    Dim buttons() As Button = CType(box.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), Button())
+                    box.BeginInvoke(New MethodInvoker(AddressOf buttons(0).PerformClick))
                 End If
             Next
             Thread.Sleep(20)

@@ -31,6 +31,25 @@ Public Class PlaylistTests
     End Sub
 
     <Fact>
+    Public Sub StopAbortsTheRunAndTheButtonGoesToReset()
+        Dim mp3 As String = NewFolder(), pl As String = NewFolder()
+        ' Enough files that the run is still going when Stop is pressed, made by the shell since
+        ' Mono's path mapping makes creating them one by one slow.
+        Dim touch As New ProcessStartInfo("bash", "-c ""cd '" & mp3 & "' && touch 'Artist '{1..10000}' - Song.mp3'""") With {.UseShellExecute = False}
+        Process.Start(touch).WaitForExit()
+        Using boxes As New MessageBoxes, frm As New frmMain
+            frm.Show()
+            frm.txtFolderMP3.Text = mp3 & "\"
+            frm.txtFolderPL.Text = pl & "\"
+            WhenShown(Of frmMain)(Sub(shown) shown.cmdStart.PerformClick())
+            frm.cmdStart.PerformClick()
+            Assert.Equal("Reset", frm.cmdStart.Text)
+            Assert.StartsWith("Cancel the process?", boxes.Texts.Single())
+            Assert.Empty(Directory.GetFiles(pl))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StartShowsTheErrorForAMissingFolderAndDoesNothingForAnEmptyBox()
         Dim pl As String = NewFolder()
         Using boxes As New MessageBoxes, frm As New frmMain
