@@ -84,6 +84,7 @@ Partial Friend Class frmTag
             GetMP3Inf()
             MemoryManagement.FlushMemory()
         Catch ex As Exception
+            FileClose(1)
             Close()
             MsgBox("JalviTix 6.0 can't open this file because its being used by another application !!", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "JalviTix 6.0")
         End Try

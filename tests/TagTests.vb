@@ -80,14 +80,28 @@ Public Class TagTests
     End Sub
 
     <Fact>
-    Public Sub EditorShowsItsMessageForAFileItCannotRead()
+    Public Sub EditorShowsItsMessageForAFileItCannotReadThenOpensTheNext()
         Dim folder As String = NewFolder()
-        Dim gone As String = Mp3(folder, "gone.mp3", Header128, 4000)
+        Dim gone As String = Mp3(folder, "a-gone.mp3", Header128, 4000)
+        Mp3(folder, "b-tiny.mp3", Header128, 10)
+        Mp3(folder, "c-good.mp3", Header128, 4000, "Good")
+        Dim shown As String = Nothing
         Using boxes As New MessageBoxes, files As frmChoose = Chooser(folder)
             File.Delete(gone)
-            ' The dialog closes itself from its Load.
+            ' The dialog closes itself from its Load, for a missing file and for one shorter
+            ' than a tag.
             files.MenuItem1.PerformClick()
-            Assert.Contains("can't open this file", boxes.Texts.Single())
+            files.fileMP3.SelectedIndex = 1
+            files.MenuItem1.PerformClick()
+            Assert.Equal(2, boxes.Texts.Count(Function(text) text.Contains("can't open this file")))
+
+            files.fileMP3.SelectedIndex = 2
+            WhenShown(Of frmTag)(Sub(frm)
+                                     shown = frm.Title.Text & "|" & frm.labBitRate.Text
+                                     frm.Close()
+                                 End Sub)
+            files.MenuItem1.PerformClick()
+            Assert.Equal("Good|Bitrate ::  128Kbit", shown)
         End Using
     End Sub
 
