@@ -93,7 +93,8 @@ Public Class TagTests
             files.MenuItem1.PerformClick()
             files.fileMP3.SelectedIndex = 1
             files.MenuItem1.PerformClick()
-            Assert.Equal(2, boxes.Texts.Count(Function(text) text.Contains("can't open this file")))
+            Assert.Equal(2, boxes.Texts.Length)
+            Assert.All(boxes.Texts, Sub(text) Assert.Contains("can't open this file", text))
 
             files.fileMP3.SelectedIndex = 2
             WhenShown(Of frmTag)(Sub(frm)
