@@ -14,7 +14,8 @@ Friend Class BrowseForFolder
 
         With bDialog
             .Description = sTitle
-            .ShowDialog()
+            ' A cancelled dialog chose no folder; Nothing lets the caller keep its old one.
+            If .ShowDialog() <> DialogResult.OK Then Return Nothing
             sRet = .SelectedPath
 
              ' Add the backslash only when missing, so drive roots like "C:\" don't get a

@@ -31,12 +31,12 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
 
     Private Sub lnkBrowseMP3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Dim bfd As New BrowseForFolder
-        txtFolderMP3.Text = bfd.BrowseDialog("Select MP3 Folder")
+        txtFolderMP3.Text = If(bfd.BrowseDialog("Select MP3 Folder"), txtFolderMP3.Text)
     End Sub
 
     Private Sub lnkBrowsePL_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Dim bfd As New BrowseForFolder
-        txtFolderPL.Text = bfd.BrowseDialog("Select Playlist Folder")
+        txtFolderPL.Text = If(bfd.BrowseDialog("Select Playlist Folder"), txtFolderPL.Text)
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -146,7 +146,7 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
                         WritePL(filteredArray, txtFolderPL.Text & sTempStr.Substring(0, sTempStr.Length - 2).Trim, cmbFormat.SelectedIndex)
                     End If
 
-                    i += filteredArray.GetUpperBound(0) + 1
+                    i += filteredArray.GetUpperBound(0)
                 End If
             Next
         End If
@@ -230,11 +230,13 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
                 sw.Close()
             Case PLType.pXML
                 Dim sw As New StreamWriter(sFilename & ".XML", False)
+                sw.WriteLine("<playlist>")
                 sw.WriteLine(ControlChars.Tab & "<title>JalviTix Playlist</title>")
                 sw.WriteLine(ControlChars.Tab & "<copyright>(C)2004 EvvetorSoft</copyright>")
                 For Each file As String In sArray
-                    sw.WriteLine(ControlChars.Tab & ControlChars.Tab & ControlChars.Tab & "<media=" & Chr(34) & file & Chr(34) & "/>")
+                    sw.WriteLine(ControlChars.Tab & ControlChars.Tab & ControlChars.Tab & "<media src=" & Chr(34) & System.Security.SecurityElement.Escape(file) & Chr(34) & "/>")
                 Next
+                sw.WriteLine("</playlist>")
                 sw.Close()
         End Select
     End Sub
@@ -269,14 +271,14 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
         ' If the dialog raises an error, the box keeps its old text.
         On Error GoTo out
         Dim bfd As New BrowseForFolder
-        txtFolderMP3.Text = bfd.BrowseDialog("Select MP3 Folder")
+        txtFolderMP3.Text = If(bfd.BrowseDialog("Select MP3 Folder"), txtFolderMP3.Text)
 out:
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error GoTo out
         Dim bfd As New BrowseForFolder
-        txtFolderPL.Text = bfd.BrowseDialog("Select Playlist Folder")
+        txtFolderPL.Text = If(bfd.BrowseDialog("Select Playlist Folder"), txtFolderPL.Text)
 out:
     End Sub
 

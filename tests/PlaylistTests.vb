@@ -68,7 +68,7 @@ Public Class PlaylistTests
 
     <Fact>
     Public Sub WritePLWritesEachFormat()
-        Dim songs() As String = {"C:\Music\Abba - SOS.mp3", "C:\Music\Queen - One.mp3"}
+        Dim songs() As String = {"C:\Music\Abba - SOS.mp3", "C:\Music\Simon & Garfunkel - Boxer.mp3"}
         Dim folder As String = NewFolder()
         Dim name As String = Path.Combine(folder, "List")
         Using frm As New frmMain
@@ -83,9 +83,11 @@ Public Class PlaylistTests
         Next
         Dim html As String = File.ReadAllText(name & ".html")
         Assert.Contains("<a href=""file://C:/Music/Abba - SOS.mp3"">Abba - SOS</a>", html)
-        Assert.Contains("<a href=""file://C:/Music/Queen - One.mp3"">Queen - One</a>", html)
-        Dim media = File.ReadAllLines(name & ".XML").Where(Function(l) l.Contains("<media="))
-        Assert.Equal({vbTab & vbTab & vbTab & "<media=""C:\Music\Abba - SOS.mp3""/>", vbTab & vbTab & vbTab & "<media=""C:\Music\Queen - One.mp3""/>"}, media)
+        Assert.Contains("<a href=""file://C:/Music/Simon & Garfunkel - Boxer.mp3"">Simon & Garfunkel - Boxer</a>", html)
+        Dim xml As New Xml.XmlDocument()
+        xml.Load(name & ".XML")
+        Assert.Equal("JalviTix Playlist", xml.SelectSingleNode("/playlist/title").InnerText)
+        Assert.Equal(songs, xml.SelectNodes("/playlist/media/@src").Cast(Of Xml.XmlNode)().Select(Function(a) a.Value))
     End Sub
 
     <Fact>
