@@ -5,6 +5,7 @@ Partial Friend Class frmTag
 	Dim MP3Length As Integer
 	Dim MP3File As String
 	Dim MP3Size As Integer
+	Dim HasTag As Boolean
     ''' <summary>
     ''' Widths match the ID3v1 fields, so assigning longer text cuts it off.
     ''' </summary>
@@ -43,18 +44,20 @@ Partial Friend Class frmTag
     Private Sub cmdRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemove.Click
         Dim Tag As String
         MP3Size = FileLen(MP3File)
-        ' The buffer length makes FileGet read everything except the last 128 bytes. A file
-        ' shorter than 128 bytes gives a negative length, and Space raises an error.
-        Tag = Space(MP3Size - 128)
-        FileOpen(1, MP3File, OpenMode.Binary)
-        FileGet(1, Tag, 1)
-        FileClose(1)
-        ' Binary writes never shorten a file, so it is deleted and written again. Between this
-        ' line and the next write the file does not exist.
-        Kill(MP3File)
-        FileOpen(1, MP3File, OpenMode.Binary)
-        FilePut(1, Tag, 1)
-        FileClose(1)
+        ' Only a file that ends in a tag is cut; the buffer length makes FileGet read everything
+        ' except the last 128 bytes.
+        If HasTag Then
+            Tag = Space(MP3Size - 128)
+            FileOpen(1, MP3File, OpenMode.Binary)
+            FileGet(1, Tag, 1)
+            FileClose(1)
+            ' Binary writes never shorten a file, so it is deleted and written again. Between this
+            ' line and the next write the file does not exist.
+            Kill(MP3File)
+            FileOpen(1, MP3File, OpenMode.Binary)
+            FilePut(1, Tag, 1)
+            FileClose(1)
+        End If
         Close()
         MemoryManagement.FlushMemory()
         MsgBox("Tag Removed Successfully !!", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "JalviTix 6.0")
@@ -71,7 +74,9 @@ Partial Friend Class frmTag
 
         FileOpen(1, MP3File, OpenMode.Binary)
         ' Fixed-length fields pad or cut each value to its width, so the record is always
-        ' 3+30+30+30+4+30+1 = 128 bytes, written over the last 128 bytes of the file.
+        ' 3+30+30+30+4+30+1 = 128 bytes, written over the file's tag, or after its end when it
+        ' has none.
+        If Not HasTag Then MP3Size += 128
         FilePut(1, "TAG" & locTitle.Value & locArtist.Value & locAlbum.Value & locYear.Value & locComment.Value & locGenre.Value, MP3Size + 1 - 128)
         FileClose(1)
         MemoryManagement.FlushMemory()
@@ -122,6 +127,9 @@ Partial Friend Class frmTag
             Album.Text = Trim(Mid(TMP.Value, 64, 30))
             Year.Text = Trim(Mid(TMP.Value, 94, 4))
             Comment.Text = Trim(Mid(TMP.Value, 98, 30))
+            ' The genre byte has no box; it is kept so that Save writes it back.
+            locGenre.Value = Mid(TMP.Value, 128, 1)
+            HasTag = True
         End If
         FileClose(1)
     End Sub
@@ -134,7 +142,6 @@ Partial Friend Class frmTag
         labFreq.Text = " "
         Labcopyp.Text = " "
         MemoryManagement.FlushMemory()
-        Me.Close()
     End Sub
 
 #Region "Upgrade Support "

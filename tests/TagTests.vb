@@ -70,13 +70,34 @@ Public Class TagTests
             Assert.Equal({"First|Artist|Album|2004|Note|Bitrate ::  128Kbit|Frequency ::  44100 Hz", "SecondArtistAlbum2004Note", ""}, shown)
             Dim saved() As Byte = File.ReadAllBytes(first)
             Assert.Equal(4000, saved.Length)
-            Assert.Equal(Tag("Edited"), Text.Encoding.ASCII.GetString(saved, 4000 - 128, 127))
+            ' The genre byte is written back as it was.
+            Assert.Equal(Tag("Edited") & Chr(12), Text.Encoding.ASCII.GetString(saved, 4000 - 128, 128))
             Assert.Equal(secondBytes.Take(4000 - 128), File.ReadAllBytes(second))
             Assert.Equal({"Tag Removed Successfully !!"}, boxes.Texts)
 
             files.MenuItem2.PerformClick()
             Assert.Empty(files.fileMP3.Items)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFileWithoutATagLosesNoAudioOnRemoveAndGetsTheTagAppendedOnSave()
+        Dim file As String = Mp3(NewFolder(), "plain.mp3", Header128, 4000)
+        Dim audio() As Byte = IO.File.ReadAllBytes(file)
+        Using boxes As New MessageBoxes, files As frmChoose = Chooser(Path.GetDirectoryName(file))
+            For Each action As Action(Of frmTag) In {Sub(frm As frmTag) frm.cmdRemove.PerformClick(),
+                                                     Sub(frm As frmTag)
+                                                         frm.Title.Text = "Plain"
+                                                         frm.cmdSave.PerformClick()
+                                                     End Sub}
+                WhenShown(Of frmTag)(action)
+                files.MenuItem1.PerformClick()
+            Next
+        End Using
+        Dim saved() As Byte = IO.File.ReadAllBytes(file)
+        Assert.Equal(4128, saved.Length)
+        Assert.Equal(audio, saved.Take(4000))
+        Assert.Equal("TAG" & "Plain".PadRight(30), Text.Encoding.ASCII.GetString(saved, 4000, 33))
     End Sub
 
     <Fact>
