@@ -35,11 +35,12 @@ Public Class library
 
 #Region "Write XML Function"
     Private Sub Write_XML()
+        Dim xmlWriter As XmlTextWriter = Nothing
 
         Try
 
             Dim xmlUni As New UnicodeEncoding()
-            Dim xmlWriter As New XmlTextWriter("C:\Program Files\JalviTix\Playlist\JalviTixList.xml", xmlUni)
+            xmlWriter = New XmlTextWriter("C:\Program Files\JalviTix\Playlist\JalviTixList.xml", xmlUni)
             'Write Xml With Formating and Indentation To Make It Easy To Read
             xmlWriter.Formatting = Formatting.Indented
             ' Each nesting level is indented by three spaces.
@@ -77,9 +78,14 @@ Public Class library
 
         Catch ex As Exception
 
-            ' Any failure while writing is retried here. That method creates the folder and writes
-            ' the whole list again.
-            Evvetor_Build2()
+            ' Any failure while writing is retried here, once the file is let go. That method
+            ' creates the folder and writes the whole list again; if it fails too, the user is told.
+            Try
+                If xmlWriter IsNot Nothing Then xmlWriter.Close()
+                Evvetor_Build2()
+            Catch ex2 As Exception
+                MsgBox("JalviTix 6.0 can't save the library !!", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "JalviTix 6.0")
+            End Try
 
         End Try
 
@@ -95,8 +101,8 @@ Public Class library
             ' the file.
             xmlReader.XmlResolver = Nothing
 
-            ' Items are appended without clearing the listbox, so loading again adds every saved
-            ' entry a second time.
+            ' The saved list replaces what the listbox shows.
+            ListBox1.Items.Clear()
             Do While xmlReader.Read()
                 Select Case xmlReader.NodeType
                     Case XmlNodeType.Element

@@ -58,6 +58,18 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
+    Public Sub ASaveThatCannotWriteTheListTellsTheUser()
+        Using boxes As New MessageBoxes, frm As library = OpenLibrary()
+            frm.ListBox1.Items.Add("/music/a.mp3")
+            ' Held by another program: no write can open it.
+            Using held As New FileStream(ListFile, FileMode.Open, FileAccess.Read, FileShare.None)
+                frm.btnsave.PerformClick()
+            End Using
+            Assert.Equal({"JalviTix 6.0 can't save the library !!"}, boxes.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RemoveTakesOutTheSelectedEntry()
         Using frm As library = OpenLibrary()
             frm.ListBox1.Items.Clear()
