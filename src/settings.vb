@@ -44,7 +44,7 @@ Public Class settings
         If runarez.Checked = True Then
             Dim myKey As RegistryKey = Registry.CurrentUser.OpenSubKey _
             ("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-            myKey.SetValue("JalviTix", "C:\Program Files\JalviTix\JalviTix.exe")
+            myKey.SetValue("JalviTix", Application.ExecutablePath)
             myKey.Close()
             ' Saved only after the Run entry is written, so 1 is not stored if opening or writing
             ' the key fails.

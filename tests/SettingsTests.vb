@@ -61,6 +61,8 @@ Public Class SettingsTests
         Registry.CurrentUser.CreateSubKey(RunKey).Close()
         Apply(Sub(frm) frm.runarez.Checked = True)
         Assert.Single(Registry.CurrentUser.OpenSubKey(RunKey).GetValueNames())
+        ' The entry starts the program from where it is.
+        Assert.Equal(Application.ExecutablePath, Registry.CurrentUser.OpenSubKey(RunKey).GetValue("JalviTix"))
         Apply(Sub(frm) frm.runarez.Checked = False)
         Assert.Empty(Registry.CurrentUser.OpenSubKey(RunKey).GetValueNames())
         Assert.Equal("11101", Ticks())
