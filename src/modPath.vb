@@ -7,7 +7,7 @@ Module modPath
         sPath = GetPathFromPathAndName(sName)
 
         If InStr(sThePathAndName, sPath) > 0 Then
-            sName = Mid(sThePathAndName, Len(sPath) + 1)
+            sName = Mid(sName, Len(sPath) + 1)
         End If
 
         GetNameFromPath = sName
@@ -78,7 +78,7 @@ Module modPath
         GetExtensionFromFileName = sTFE
         Exit Function
 NoExtension:
-        sTheFile = ""
+        sTheFile = sTheFileAndExt
         GetExtensionFromFileName = ""
     End Function
 
