@@ -8,24 +8,24 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
     ''' the function then falls through to the default False.
     ''' </summary>
     Public Function CheckFields() As Boolean
-        Dim CheckFields1 As Boolean
+        Dim bMP3Valid As Boolean
         If txtFolderMP3.Text <> "" Then
             If Not System.IO.Directory.Exists(txtFolderMP3.Text) Then
                 MessageBox.Show("The MP3 'source folder' selected isn't valid !!", "JalviTix Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                CheckFields1 = True
+                bMP3Valid = True
             End If
         End If
-        Dim CheckFields2 As Boolean
+        Dim bPLValid As Boolean
         If txtFolderPL.Text <> "" Then
             If Not System.IO.Directory.Exists(txtFolderPL.Text) Then
                 MessageBox.Show("The Playlist 'source folder' selected isn't valid !!", "JalviTix Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                CheckFields2 = True
+                bPLValid = True
             End If
         End If
-        If CheckFields1 And CheckFields2 Then
-            Return CheckFields1 And CheckFields2
+        If bMP3Valid And bPLValid Then
+            Return bMP3Valid And bPLValid
         End If
     End Function
 
@@ -124,8 +124,6 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
         Dim fi As FileInfo()
         fi = di.GetFiles("*.mp3")
 
-        Dim dtStartTime As DateTime = DateTime.Now
-
         If chkAll.Checked Then
             Dim filteredArray() As String = FilterArtists("", fi)
             ' The folder text is joined without a separator, so the file lands inside the folder
@@ -151,8 +149,6 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
             Next
         End If
 
-        Dim dtEndTime As DateTime = DateTime.Now
-        Dim ts As TimeSpan = (DateTime.UtcNow.Subtract(dtStartTime))
         MessageBox.Show("Process Complete !!", "JalviTix 6.0", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub
@@ -212,14 +208,14 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
                 sw.WriteLine(ControlChars.Tab & "<head>")
                 sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "<title>JalviTix Playlist</title>")
                 sw.WriteLine(ControlChars.Tab & "</head>")
-                sw.WriteLine(ControlChars.Tab & "<body leftmargin=70 bgcolor=" & Chr(34) & "" & Chr(34) & " link=" & Chr(34) & "black" & Chr(34) & " alink=" & Chr(34) & "black" & Chr(34) & " vlink=" & Chr(34) & "black" & Chr(34) & ">")
-                sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "<font color=" & Chr(34) & "#FFFFFF" & Chr(34) & " size=2>JalviTix Playlist :: Please click on the song you would like to play from the list below.</font><p><p>")
-                sw.WriteLine(ControlChars.Tab & "<style type=" & Chr(34) & "text/css" & Chr(34) & ">")
+                sw.WriteLine(ControlChars.Tab & "<body leftmargin=70 bgcolor=" & ControlChars.Quote & "" & ControlChars.Quote & " link=" & ControlChars.Quote & "black" & ControlChars.Quote & " alink=" & ControlChars.Quote & "black" & ControlChars.Quote & " vlink=" & ControlChars.Quote & "black" & ControlChars.Quote & ">")
+                sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "<font color=" & ControlChars.Quote & "#FFFFFF" & ControlChars.Quote & " size=2>JalviTix Playlist :: Please click on the song you would like to play from the list below.</font><p><p>")
+                sw.WriteLine(ControlChars.Tab & "<style type=" & ControlChars.Quote & "text/css" & ControlChars.Quote & ">")
                 sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "body {margin: 0 0 0 0; text-align:left; width:100%; height:100%; background-color: #C4C1BA; filter:progid:DXImageTransform.Microsoft.Gradient(startColorStr='#364F74', endColorStr='#FFFFFF', gradientType='0')}")
                 sw.WriteLine("</style>")
-                sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "<font color=" & Chr(34) & "#FFFFFF" & Chr(34) & " size=2></font><p>")
+                sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "<font color=" & ControlChars.Quote & "#FFFFFF" & ControlChars.Quote & " size=2></font><p>")
                 For Each file As String In sArray
-                    sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "&nbsp;&nbsp;&nbsp;<font face=" & Chr(34) & "White" & Chr(34) & " size=3><a href=" & Chr(34) & "file://" & file.Replace("\", "/") & Chr(34) & ">" & RemovePath(file) & "</a></font><br><br>")
+                    sw.WriteLine(ControlChars.Tab & ControlChars.Tab & "&nbsp;&nbsp;&nbsp;<font face=" & ControlChars.Quote & "White" & ControlChars.Quote & " size=3><a href=" & ControlChars.Quote & "file://" & file.Replace("\", "/") & ControlChars.Quote & ">" & RemovePath(file) & "</a></font><br><br>")
                 Next
                 sw.Close()
             Case PLType.pTXT
@@ -234,7 +230,7 @@ Public Class frmMain : Inherits System.Windows.Forms.Form
                 sw.WriteLine(ControlChars.Tab & "<title>JalviTix Playlist</title>")
                 sw.WriteLine(ControlChars.Tab & "<copyright>(C)2004 EvvetorSoft</copyright>")
                 For Each file As String In sArray
-                    sw.WriteLine(ControlChars.Tab & ControlChars.Tab & ControlChars.Tab & "<media src=" & Chr(34) & System.Security.SecurityElement.Escape(file) & Chr(34) & "/>")
+                    sw.WriteLine(ControlChars.Tab & ControlChars.Tab & ControlChars.Tab & "<media src=" & ControlChars.Quote & System.Security.SecurityElement.Escape(file) & ControlChars.Quote & "/>")
                 Next
                 sw.WriteLine("</playlist>")
                 sw.Close()
@@ -282,7 +278,7 @@ out:
 out:
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnreset.Click
+    Private Sub btnreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnreset.Click
         txtFolderMP3.Text = ""
         txtFolderPL.Text = ""
         cmbFormat.Text = ""
