@@ -8,11 +8,9 @@ Public Class library
     ''' <summary>
     ''' Shows the file dialog and appends every chosen file. If the user cancels, nothing is added.
     ''' </summary>
-    Public Overloads Function af() As String
-        Dim Openfiledialog1filter As String
+    Public Sub AddFiles()
         ' Set Filter to only display mp, mp, jpg and image files.
-        Openfiledialog1filter = "All Audio & Photo Files|*.wav;*.snd;*.au;*.aif;*.mpg;*.mpeg;*.m1v;*mp2;*.mpa;*.mp3;*.mp2;*.mid;*.rmi;*.midi;*.asf;*.wm;*.wma;*.wmv;*.avi;*.cda;*.asx;*.wax;*.m3u;*.wpl;*.wxz;*.vob;*.aiff;*.jpg;*.jpeg;*.bmp;*.gif;*.png;*.tga|Photo File(JPG,JPEG,GIF,BMP,PNG,TGA|*.jpg;*.jpeg;*.bmp;*.gif;*.png;*.tga|Audio Files(WAV,SND,AU,AIF)|*.wav;*.snd;*.au;*.aif|Movie Files(MPG,MPEG,M1V,MP2,MPA)|*.mpg;*.mpeg;*.m1v;*mp2;*.mpa|Small Audio Files(MP3,MP2,MPA)|*.mp3;*.mp2;*.mpa|MIDI Audio(MID,RMI,MIDI)|*.mid;*.rmi;*.midi|Windows Media File(ASF,WM,WMA,WMV)|*.asf;*.wm;*.wma;*.wmv|Windows Video File(AVI,WMV)|*.avi;*.wmv|Playlists(ASX,WAX,M3U,WPL,WXZ)|*.asx;*.wax;*.m3u;*.wpl;*.wxz|DVD Files(.VOB)|*.VOB|Aiff Audio(.aiff)|*.aiff|All Files(*.*)|*.*"
-        OpenFileDialog1.Filter = Openfiledialog1filter
+        OpenFileDialog1.Filter = "All Audio & Photo Files|*.wav;*.snd;*.au;*.aif;*.mpg;*.mpeg;*.m1v;*mp2;*.mpa;*.mp3;*.mp2;*.mid;*.rmi;*.midi;*.asf;*.wm;*.wma;*.wmv;*.avi;*.cda;*.asx;*.wax;*.m3u;*.wpl;*.wxz;*.vob;*.aiff;*.jpg;*.jpeg;*.bmp;*.gif;*.png;*.tga|Photo File(JPG,JPEG,GIF,BMP,PNG,TGA|*.jpg;*.jpeg;*.bmp;*.gif;*.png;*.tga|Audio Files(WAV,SND,AU,AIF)|*.wav;*.snd;*.au;*.aif|Movie Files(MPG,MPEG,M1V,MP2,MPA)|*.mpg;*.mpeg;*.m1v;*mp2;*.mpa|Small Audio Files(MP3,MP2,MPA)|*.mp3;*.mp2;*.mpa|MIDI Audio(MID,RMI,MIDI)|*.mid;*.rmi;*.midi|Windows Media File(ASF,WM,WMA,WMV)|*.asf;*.wm;*.wma;*.wmv|Windows Video File(AVI,WMV)|*.avi;*.wmv|Playlists(ASX,WAX,M3U,WPL,WXZ)|*.asx;*.wax;*.m3u;*.wpl;*.wxz|DVD Files(.VOB)|*.VOB|Aiff Audio(.aiff)|*.aiff|All Files(*.*)|*.*"
         OpenFileDialog1.RestoreDirectory = True
         ' This replaces the designer's "My Music" text with the real folder path of the current
         ' user.
@@ -22,8 +20,7 @@ Public Class library
         If OpenFileDialog1.FileName = "" Then
 
         Else
-            Dim strArray As Object = Me.OpenFileDialog1.FileNames
-            Me.ListBox1.Items.AddRange(strArray)
+            Me.ListBox1.Items.AddRange(Me.OpenFileDialog1.FileNames)
             ' The dialog keeps FileName between showings. Clearing it lets a later cancel be
             ' recognised by the empty name.
             OpenFileDialog1.FileName = ""
@@ -31,7 +28,7 @@ Public Class library
             ' next one, which exists because at least one file was just appended.
             ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
         End If
-    End Function
+    End Sub
 
 #Region "Write XML Function"
     Private Sub Write_XML()
@@ -59,12 +56,12 @@ Public Class library
                 xmlWriter.WriteStartElement("MP3")
 
                 'Add Attributes
-                Dim Title As String = ""
+                Dim FileName As String = ""
                 ' Each entry is read by selecting it, so after saving, the last entry is left
                 ' selected. An empty list writes only the root element.
                 ListBox1.SetSelected(i, True)
-                Title = ListBox1.SelectedItem
-                xmlWriter.WriteAttributeString("File", Title)
+                FileName = ListBox1.SelectedItem
+                xmlWriter.WriteAttributeString("File", FileName)
 
                 'end Sub Elements
                 xmlWriter.WriteEndElement()
@@ -144,10 +141,10 @@ Public Class library
 #Region "Build XML Document"
     Private Sub Evvetor_Build()
         Dim security_attr As New Win32API.SECURITY_ATTRIBUTES
-        Dim temp As String = "C:\Program Files\JalviTix\Playlist\"
+        Dim dirName As String = "C:\Program Files\JalviTix\Playlist\"
         ' The result is not checked. The writer below opens the file whether or not this call
         ' created the folder.
-        Win32API.CreateDirectory(temp, security_attr)
+        Win32API.CreateDirectory(dirName, security_attr)
         Dim xmlUni As New UnicodeEncoding()
         ' The file is overwritten with a root element and no entries. UnicodeEncoding writes
         ' UTF-16 with a byte order mark.
@@ -170,10 +167,10 @@ Public Class library
     End Sub
 
     Sub Evvetor_Build2()
-        Dim secority_attr As New Win32API.SECURITY_ATTRIBUTES
+        Dim security_attr As New Win32API.SECURITY_ATTRIBUTES
         'Create Playlsit directory if it doesn't exist.
         Dim dirName As String = "C:\Program Files\JalviTix\Playlist\"
-        Win32API.CreateDirectory(dirName, secority_attr)
+        Win32API.CreateDirectory(dirName, security_attr)
 
         'Build blank xml document to add data to.
         Dim xmlUni As New UnicodeEncoding()
@@ -211,11 +208,10 @@ Public Class library
             'Start Sub Elements
             xmlWriter.WriteStartElement("JalviTixList")
             'Add Attributes
-            Dim Album As String = ""
-            Dim Title As String = ""
+            Dim FileName As String = ""
             ListBox1.SetSelected(j, True)
-            Album = ListBox1.SelectedItem
-            xmlWriter.WriteAttributeString("File", Album)
+            FileName = ListBox1.SelectedItem
+            xmlWriter.WriteAttributeString("File", FileName)
             'end Sub Elements
             xmlWriter.WriteEndElement()
         Next
@@ -266,7 +262,7 @@ Public Class library
     End Sub
 #End Region
 
-    Private Sub libr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub library_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'When form loads load the xml information into the form listbox.
         Read_XML()
         'Highlist selected item in playlist.
@@ -283,7 +279,7 @@ Public Class library
 
 #Region "Button Clicks"
     Private Sub btnadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnadd.Click
-        af()
+        AddFiles()
     End Sub
 
     Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
@@ -317,7 +313,7 @@ Public Class library
 #Region "ContextMenu"
     'Add Item to playlist
     Private Sub AddToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToolStripMenuItem1.Click
-        af()
+        AddFiles()
     End Sub
     'Save playlist to XML
     Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
