@@ -52,7 +52,7 @@ Partial Class frmTag
 	Friend WithEvents Comment As System.Windows.Forms.TextBox
 	Friend WithEvents Track As System.Windows.Forms.TextBox
 	Public WithEvents labTrack As System.Windows.Forms.Label
-	Public WithEvents Labcopyp As System.Windows.Forms.Label
+	Public WithEvents labCopyright As System.Windows.Forms.Label
 	Friend WithEvents Panel1 As System.Windows.Forms.Panel
 	Friend WithEvents Label5 As System.Windows.Forms.Label
 	Friend WithEvents Label6 As System.Windows.Forms.Label
@@ -77,7 +77,7 @@ Partial Class frmTag
         Me.labSize = New System.Windows.Forms.Label
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog
         Me.labTrack = New System.Windows.Forms.Label
-        Me.Labcopyp = New System.Windows.Forms.Label
+        Me.labCopyright = New System.Windows.Forms.Label
         Me.Artist = New System.Windows.Forms.TextBox
         Me.Title = New System.Windows.Forms.TextBox
         Me.Album = New System.Windows.Forms.TextBox
@@ -269,18 +269,18 @@ Partial Class frmTag
         Me.labTrack.Text = "Track"
         Me.labTrack.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
-        'Labcopyp
+        'labCopyright
         '
-        Me.Labcopyp.BackColor = System.Drawing.Color.Transparent
-        Me.Labcopyp.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Labcopyp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Labcopyp.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Labcopyp.ForeColor = System.Drawing.Color.Black
-        Me.Labcopyp.Location = New System.Drawing.Point(352, 136)
-        Me.Labcopyp.Name = "Labcopyp"
-        Me.Labcopyp.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Labcopyp.Size = New System.Drawing.Size(248, 16)
-        Me.Labcopyp.TabIndex = 52
+        Me.labCopyright.BackColor = System.Drawing.Color.Transparent
+        Me.labCopyright.Cursor = System.Windows.Forms.Cursors.Default
+        Me.labCopyright.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.labCopyright.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.labCopyright.ForeColor = System.Drawing.Color.Black
+        Me.labCopyright.Location = New System.Drawing.Point(352, 136)
+        Me.labCopyright.Name = "labCopyright"
+        Me.labCopyright.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.labCopyright.Size = New System.Drawing.Size(248, 16)
+        Me.labCopyright.TabIndex = 52
         '
         'Artist
         '
@@ -390,7 +390,7 @@ Partial Class frmTag
         Me.Controls.Add(Me.Album)
         Me.Controls.Add(Me.Title)
         Me.Controls.Add(Me.Artist)
-        Me.Controls.Add(Me.Labcopyp)
+        Me.Controls.Add(Me.labCopyright)
         Me.Controls.Add(Me.labTrack)
         Me.Controls.Add(Me.cmdRemove)
         Me.Controls.Add(Me.cmdSave)

@@ -42,20 +42,20 @@ Partial Friend Class frmTag
     End Class
 
     Private Sub cmdRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemove.Click
-        Dim Tag As String
+        Dim Audio As String
         MP3Size = FileLen(MP3File)
         ' Only a file that ends in a tag is cut; the buffer length makes FileGet read everything
         ' except the last 128 bytes.
         If HasTag Then
-            Tag = Space(MP3Size - 128)
+            Audio = Space(MP3Size - 128)
             FileOpen(1, MP3File, OpenMode.Binary)
-            FileGet(1, Tag, 1)
+            FileGet(1, Audio, 1)
             FileClose(1)
             ' Binary writes never shorten a file, so it is deleted and written again. Between this
             ' line and the next write the file does not exist.
             Kill(MP3File)
             FileOpen(1, MP3File, OpenMode.Binary)
-            FilePut(1, Tag, 1)
+            FilePut(1, Audio, 1)
             FileClose(1)
         End If
         Close()
@@ -104,7 +104,7 @@ Partial Friend Class frmTag
         labLayer.Text = "Layer ::  " & info.MPEG & " " & info.LAYER
         labBitRate.Text = "Bitrate ::  " & info.BITRATE
         labFreq.Text = "Frequency ::  " & info.FREQ
-        Labcopyp.Text = "Copyright ::  " & info.COPYRIGHT
+        labCopyright.Text = "Copyright ::  " & info.COPYRIGHT
 
     End Sub
     Private Sub GetTagInf()
@@ -140,7 +140,7 @@ Partial Friend Class frmTag
         labLayer.Text = " "
         labBitRate.Text = " "
         labFreq.Text = " "
-        Labcopyp.Text = " "
+        labCopyright.Text = " "
         MemoryManagement.FlushMemory()
     End Sub
 
