@@ -33,7 +33,6 @@ Module Functions
     Public Sub getMP3Info(ByVal lpMP3File As String, ByRef lpMP3Info As MP3Info)
         'opens specified MP3 file and gets information from
         'its header. Information is returned in MP3Info struct
-        Dim bytSubSample As Byte ' to sadrzava bitove sample stable
         Dim sampRate As Single ' sampling rate iz byte sub sample
         Dim bitrate As Byte ' to sadrzava bitrate
         Dim MPEGfactor As Byte ' mpeg faktor 1=2 2=1 u pomnozit
@@ -217,7 +216,7 @@ Module Functions
     Public Function Between(ByVal accNum As Byte, ByVal accDown As Byte, ByVal accUp As Byte) As Boolean
         'return True if accNum is between accDown and accUp
         'else return False
-        If CInt(accNum) >= CInt(accDown) And CInt(accNum) <= CInt(accUp) Then
+        If accNum >= accDown And accNum <= accUp Then
             Between = True
         Else
             Between = False

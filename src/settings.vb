@@ -63,7 +63,7 @@ error4:
         Me.Close()
         Close()
         MemoryManagement.FlushMemory()
-        MsgBox("JalviTix 6.0 will now close for the settings to take effect !!", 64, "JalviTix 6.0")
+        MsgBox("JalviTix 6.0 will now close for the settings to take effect !!", MsgBoxStyle.Information, "JalviTix 6.0")
     End Sub
 
     ''' <summary>
